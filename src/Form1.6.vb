@@ -510,7 +510,7 @@ Public Class FileWriter
             End If
         End Try
     End Sub
-    Public Sub Log_Writer(ByVal FileNameData As String, ByVal Data As String, ByVal AppendMode As Boolean, ByVal CodeSet As Integer)
+    Public Sub OutText(ByVal FileNameData As String, ByVal Data As String, ByVal AppendMode As Boolean, ByVal CodeSet As Integer)
         Try
             Dim FFN As Integer = FreeFile()
             Dim FN As String = FileNameData
