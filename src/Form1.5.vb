@@ -132,9 +132,9 @@ Partial Public Class Form1
         'スタイルフォルダ探索
         ' ─────────────────────────────────────────────────────────────
         If FolderExist("style") = True Then
-            If FileExist("style\mystyle.rts") = True Then
+            If FileExist("style/mystyle.rts") = True Then
 
-                If ReadFile("style\mystyle.rts", "style") = False Then
+                If ReadFile("style/mystyle.rts", "style") = False Then
                     MsgBox("mystyle.rtsの読み込みに失敗しました", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
                 End If
 
@@ -317,7 +317,7 @@ Partial Public Class Form1
         ' ─────────────────────────────────────────────────────────────
 
         '出力先のパスを設定する
-        OutFilePath = OutFolderPath_Label.Text & "\" & OutFileName_TBox.Text.Trim
+        OutFilePath = OutFolderPath_Label.Text & "/" & OutFileName_TBox.Text.Trim
         ' Every exit after this point must call [Using](True). The No branch does so directly and
         ' the Finally covers the rest.
         [Using](False)    '連打防止

@@ -42,11 +42,11 @@ Partial Public Class Form1
             'ストックデータの書き出し
             If FolderExist("style") Then
                 '⇒あったらstyleファイルのread-only属性チェック
-                If FileExist("style\mystyle.rts") Then
+                If FileExist("style/mystyle.rts") Then
                     'ある場合
-                    If ReadOnlyType("style\mystyle.rts") = False Then
+                    If ReadOnlyType("style/mystyle.rts") = False Then
                         '削除可能な場合
-                        System.IO.File.Delete("style\mystyle.rts")
+                        System.IO.File.Delete("style/mystyle.rts")
                         Can_Write = True
                     Else
                         '削除不可能な場合
@@ -85,7 +85,7 @@ Partial Public Class Form1
                 Next er
                 ' Paths under "style" are relative, so they resolve against the current working
                 ' directory.
-                obj.Ini_Writer(All_Data, "style\mystyle.rts")
+                obj.Ini_Writer(All_Data, "style/mystyle.rts")
                 Info_Label.Text = "設定の保存が完了しました"
             Else
                 'READ-ONLY属性ファイルありの場合は書き込みを中断
@@ -132,8 +132,8 @@ Partial Public Class Form1
             Top_TBox.Clear()
             Loop_TBox.Clear()
             End_TBox.Clear()
-            If System.IO.File.Exists("style\" & Style_CBox.Text) Then
-                If ReadFile("style\" & Style_CBox.Text, "style") = False Then
+            If System.IO.File.Exists("style/" & Style_CBox.Text) Then
+                If ReadFile("style/" & Style_CBox.Text, "style") = False Then
                     MsgBox("スタイルファイルの読み込みに失敗しました", 16, "東方永夜抄 ReplayTable Maker")
                 End If
             Else
@@ -147,7 +147,7 @@ Partial Public Class Form1
 
 #Region " 全消去およびその補佐 "
     Private Sub Reget_MItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Reget_MItem.Click
-        GetAllFiles(RepFolderPath & "\", "th8_*.rpy")
+        GetAllFiles(RepFolderPath & "/", "th8_*.rpy")
     End Sub
     Private Sub OutFileName_TBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles OutFileName_TBox.Leave
         ' Removes the characters Windows forbids in file names, plus comma and semicolon, then

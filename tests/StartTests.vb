@@ -12,4 +12,13 @@ Public Class StartTests
                      f.FileList_LView.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
         Assert.Equal(0, f.CodeSet_CBox.SelectedIndex)
     End Sub
+
+    <Fact>
+    Public Sub Reget_ListsTheFolderAgain()
+        Dim f = Open()
+        File.Copy(Path.Combine(Dir, "replay", "th8_01.rpy"), Path.Combine(Dir, "replay", "th8_09.rpy"))
+        File.Delete(Path.Combine(Dir, "replay", "th8_02.rpy"))
+        f.Reget_MItem.PerformClick()
+        Assert.Equal({"th8_01.rpy", "th8_03.rpy", "th8_04.rpy", "th8_09.rpy"}, Listed(f))
+    End Sub
 End Class
