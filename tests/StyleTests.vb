@@ -5,7 +5,7 @@ Public Class StyleTests
     <Fact>
     Public Sub Save_WritesMyStyleThatTheNextStartLoads()
         Dim f = Open()
-        f.Top_TBox.Text = "<table>" & vbCrLf & "<tr><th>name</th></tr>"
+        f.Top_TBox.Text = "<table>" & vbCrLf & "<tr><th>名前</th></tr>"
         f.Loop_TBox.Text = "<tr><td>\pname</td></tr>"
         f.End_TBox.Text = "</table>"
         f.Save_Button.PerformClick()
