@@ -206,7 +206,7 @@ Partial Public Class Form1
             Application.DoEvents()
             [Using](False)
             Dim NameData As String = ""
-            Dim count As String = 0
+            Dim count As Integer = 0
             Dim B_count As Integer = 0
             For I As Integer = 0 To FileList_LView.SelectedItems.Count - 1
                 ' Sub-item 13 holds the path that is shown in the question and deleted below.

@@ -1,0 +1,37 @@
+''' <summary>Jobs 4 to 6: sorting, removing rows from the list and deleting replays from disk.</summary>
+Public Class ListTests
+    Inherits Harness
+
+    Private Function Replay(ByVal Name As String) As String
+        Return Path.Combine(Dir, "replay", Name)
+    End Function
+
+    <Fact>
+    Public Sub Delete_DeletesWritableFilesAndKeepsReadOnlyOnes()
+        Dim f = Open()
+        File.SetAttributes(Replay("th8_01.rpy"), FileAttributes.ReadOnly)
+        f.FileList_LView.Items(0).Selected = True
+        f.FileList_LView.Items(1).Selected = True
+        Answers.Enqueue("Yes")
+        f.Delete_MItem.PerformClick()
+        Assert.Equal("読み取り専用に設定されているため削除できません", Said(1))
+        Assert.Equal(2, Said.Count)
+        Assert.True(File.Exists(Replay("th8_01.rpy")))
+        Assert.False(File.Exists(Replay("th8_02.rpy")))
+        Assert.Equal({"th8_01.rpy", "th8_03.rpy", "th8_04.rpy"}, Listed(f))
+        Assert.True(f.FileList_LView.Enabled)
+        Assert.True(f.Run_Button.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Delete_DropsTheRowOfAFileThatIsGone()
+        Dim f = Open()
+        File.Delete(Replay("th8_03.rpy"))
+        f.FileList_LView.Items(2).Selected = True
+        Answers.Enqueue("Yes")
+        Answers.Enqueue("Yes")
+        f.Delete_MItem.PerformClick()
+        Assert.Equal(2, Said.Count)
+        Assert.Equal({"th8_01.rpy", "th8_02.rpy", "th8_04.rpy"}, Listed(f))
+    End Sub
+End Class
