@@ -477,6 +477,7 @@ Partial Public Class Form1
                                             ' Splits the play time on its first space into the
                                             ' date part and the time part.
                                             PlayDate = PlayCode.Split(" "c)(0) '解析して年月日時
+                                            PlayDay = PlayDate '日付
                                             PlayTime = PlayCode.Split(" "c)(1)
 
                                         Case "キャラ名"
