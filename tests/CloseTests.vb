@@ -21,4 +21,32 @@ Public Class CloseTests
         Assert.True(g.AutoExtension_Off_CBox.Checked)
         Assert.Equal(4, g.FileList_LView.Items.Count)
     End Sub
+
+    <Fact>
+    Public Sub ReadOnlyConfig_IsReportedAndNoCancelsTheClose()
+        Dim f = Open()
+        Dim saved = File.ReadAllText("config.ini")
+        File.SetAttributes("config.ini", FileAttributes.ReadOnly)
+        Answers.Enqueue("OK")
+        Answers.Enqueue("No")
+        f.Close()
+        Assert.Equal({"config.iniは読み取り専用属性に設定されています", "設定を保存せずに終了しますか？"}, Said)
+        Assert.False(f.IsDisposed)
+        Answers.Enqueue("OK")
+        Answers.Enqueue("Yes")
+        f.Close()
+        Assert.True(f.IsDisposed)
+        Assert.Equal(saved, File.ReadAllText("config.ini"))
+    End Sub
+
+    <Fact>
+    Public Sub Close_IsRefusedWhileAnExportRuns()
+        Dim f = Open()
+        OnDialog = Sub(text) f.Close()
+        f.Run_Button.PerformClick()
+        Assert.Equal({"出力処理が完了しました"}, Said)
+        Assert.False(f.IsDisposed)
+        f.Close()
+        Assert.True(f.IsDisposed)
+    End Sub
 End Class

@@ -10,6 +10,8 @@ Public MustInherit Class Harness
     Protected ReadOnly Said As New List(Of String)
     ''' <summary>The buttons to press, in order; with none left the first button is pressed.</summary>
     Protected ReadOnly Answers As New Queue(Of String)
+    ''' <summary>Run with each dialog's text before it is answered, where a test sets it.</summary>
+    Protected OnDialog As Action(Of String)
     Private WithEvents Clicker As New Timer With {.Interval = 20}
     Private ReadOnly Home As String = Environment.CurrentDirectory
     Protected Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding(932)
@@ -56,9 +58,10 @@ Public MustInherit Class Harness
     End Sub
 
     Private Sub Clicker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clicker.Tick
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.DialogResult = DialogResult.None).ToList()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso x.Visible).ToList()
             Dim text = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
             Said.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+            OnDialog?.Invoke(Said.Last())
             Dim buttons = f.Controls.OfType(Of Button).ToList()
             Dim wanted = If(Answers.Count > 0, Answers.Dequeue(), buttons(0).Text)
             buttons.First(Function(b) b.Text = wanted).PerformClick()

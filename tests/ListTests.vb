@@ -7,6 +7,34 @@ Public Class ListTests
     End Function
 
     <Fact>
+    Public Sub Sort_ByTextNumberAndDateAndReversedOnTheSameColumn()
+        Dim f = Open()
+        Raise(f.FileList_LView, "OnColumnClick", New ColumnClickEventArgs(6))
+        Assert.Equal({"th8_03.rpy", "th8_04.rpy", "th8_02.rpy", "th8_01.rpy"}, Listed(f))
+        f.Sort_Date_MItem.PerformClick()
+        Assert.Equal({"th8_04.rpy", "th8_03.rpy", "th8_01.rpy", "th8_02.rpy"}, Listed(f))
+        f.Sort_Miss_MItem.PerformClick()
+        Assert.Equal({"th8_02.rpy", "th8_04.rpy", "th8_01.rpy", "th8_03.rpy"}, Listed(f))
+        Raise(f.FileList_LView, "OnColumnClick", New ColumnClickEventArgs(8))
+        Assert.Equal({"th8_03.rpy", "th8_01.rpy", "th8_04.rpy", "th8_02.rpy"}, Listed(f))
+    End Sub
+
+    <Fact>
+    Public Sub RemoveAndClear_TakeRowsOffTheListOnly()
+        Dim f = Open()
+        f.FileList_LView.Items(0).Selected = True
+        f.FileList_LView.Items(2).Selected = True
+        f.Remove_MItem.PerformClick()
+        Assert.Equal({"th8_02.rpy", "th8_04.rpy"}, Listed(f))
+        Assert.True(f.Remove_MItem.Enabled)
+        f.AllClear_MItem.PerformClick()
+        Assert.Empty(Listed(f))
+        Assert.Equal({False, False, False}, {f.Remove_MItem.Enabled, f.Delete_MItem.Enabled, f.AllClear_MItem.Enabled})
+        Assert.Equal(5, Directory.GetFiles(Path.Combine(Dir, "replay")).Length)
+        Assert.Empty(Said)
+    End Sub
+
+    <Fact>
     Public Sub Delete_DeletesWritableFilesAndKeepsReadOnlyOnes()
         Dim f = Open()
         File.SetAttributes(Replay("th8_01.rpy"), FileAttributes.ReadOnly)
