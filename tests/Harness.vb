@@ -47,9 +47,14 @@ Public MustInherit Class Harness
         Return f
     End Function
 
+    ''' <summary>One column of the replay list, in list order.</summary>
+    Protected Shared Function Column(ByVal f As Form1, ByVal Index As Integer) As String()
+        Return f.FileList_LView.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Index).Text).ToArray()
+    End Function
+
     ''' <summary>Names of the listed replays, in list order.</summary>
     Protected Shared Function Listed(ByVal f As Form1) As String()
-        Return f.FileList_LView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+        Return Column(f, 0)
     End Function
 
     ''' <summary>Raises a control's event the way Windows Forms does, through its protected On... method.</summary>

@@ -2,10 +2,6 @@
 Public Class StartTests
     Inherits Harness
 
-    Private Shared Function Column(ByVal f As Form1, ByVal Index As Integer) As String()
-        Return f.FileList_LView.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(Index).Text).ToArray()
-    End Function
-
     <Fact>
     Public Sub Start_ListsTheValidReplaysWithTheirFields()
         Dim f = Open()
