@@ -27,7 +27,7 @@ Public Class ExportTests
         Dim lines = File.ReadAllLines(Export(f, "\lcnt|\pname|\pmode|\pdate|\pday|\ptime|\pchar|\pscore2|\pscore|\pdef|\pcard|\pcno2|\pcno|" &
                                              "\pcname|\pend|\pcore|\pmiss|\pbomb|\pfps|\phuman|\pver|\fname|\fpath|\today|\now|\time" & vbCrLf), SJIS)
         Assert.StartsWith("<top>1|ALICE|Story/Practice Mode|2005/08/14|2005/08/14|15:32|霊夢＆紫|123,456,780|123456780|Normal|6A|||" &
-                          "|6A|Story/Practice Mode [6A]|3|5|0.52%|65.21%|1.00d|th8_01.rpy|" & Path.Combine(Dir, "replay", "th8_01.rpy") & "|", lines(0))
+                          "|6A|Story/Practice Mode [6A]|3|5|0.52%|65.21%|1.00d|th8_01.rpy|" & Replay("th8_01.rpy") & "|", lines(0))
         Assert.StartsWith("2|MARISA|SpellCard Practice|2005/09/01|2005/09/01|21:05|魔理沙＆アリス|98,765,430|98765430|Last Word|No.210 夜符「長い夜明け」|210|No.210|" &
                           "夜符「長い夜明け」||No.210 夜符「長い夜明け」|0|0|1.20%|48.50%|1.00d|th8_02.rpy|", lines(1))
         Assert.StartsWith("3|SAKUYA|Extra Mode|2005/05/20|2005/05/20|09:10|咲夜＆レミリア|45,000,000|45000000|Extra|Extra|||" &
@@ -88,8 +88,8 @@ Public Class ExportTests
     <Fact>
     Public Sub Export_ReportsAndSkipsAReplayThatCannotBeRead()
         Dim f = Open()
-        File.WriteAllText(Path.Combine(Dir, "replay", "th8_02.rpy"), "スコア" & vbTab & vbTab & "many" & vbCrLf, SJIS)
-        File.Delete(Path.Combine(Dir, "replay", "th8_03.rpy"))
+        File.WriteAllText(Replay("th8_02.rpy"), "スコア" & vbTab & vbTab & "many" & vbCrLf, SJIS)
+        File.Delete(Replay("th8_03.rpy"))
         Assert.Equal("<top>th8_01.rpy;th8_04.rpy;<end>", File.ReadAllText(Export(f, "\fname;"), SJIS))
         Assert.Equal(3, Said.Count)
         Assert.Contains("の状態が疑わしいです", Said(0))

@@ -28,6 +28,11 @@ Public MustInherit Class Harness
         Clicker.Start()
     End Sub
 
+    ''' <summary>The path of a file in the working directory's replay/.</summary>
+    Protected Function Replay(ByVal Name As String) As String
+        Return Path.Combine(Dir, "replay", Name)
+    End Function
+
     ''' <summary>A config.ini line as Form1_Closing writes it.</summary>
     Protected Shared Function Setting(ByVal Name As String, ByVal Value As String) As String
         Return "[" & Name.PadRight(15) & "]`" & Value

@@ -2,10 +2,6 @@
 Public Class ListTests
     Inherits Harness
 
-    Private Function Replay(ByVal Name As String) As String
-        Return Path.Combine(Dir, "replay", Name)
-    End Function
-
     <Fact>
     Public Sub Sort_ByTextNumberAndDateAndReversedOnTheSameColumn()
         Dim f = Open()

@@ -8,7 +8,7 @@ Public Class StartTests
         Assert.Empty(Said)
         Assert.Equal({"th8_01.rpy", "th8_02.rpy", "th8_03.rpy", "th8_04.rpy"}, Listed(f))
         Assert.Equal({"th8_01.rpy", "ALICE", "2005/08/14 15:32", "霊夢＆紫", "Story / Practice", "123456780", "Normal",
-                      "6A", "3", "5", "0.52", "65.21", "1.00d", Path.Combine(Dir, "replay", "th8_01.rpy")},
+                      "6A", "3", "5", "0.52", "65.21", "1.00d", Replay("th8_01.rpy")},
                      f.FileList_LView.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))
         Assert.Equal(0, f.CodeSet_CBox.SelectedIndex)
     End Sub
@@ -34,8 +34,8 @@ Public Class StartTests
     <Fact>
     Public Sub Reget_ListsTheFolderAgain()
         Dim f = Open()
-        File.Copy(Path.Combine(Dir, "replay", "th8_01.rpy"), Path.Combine(Dir, "replay", "th8_09.rpy"))
-        File.Delete(Path.Combine(Dir, "replay", "th8_02.rpy"))
+        File.Copy(Replay("th8_01.rpy"), Replay("th8_09.rpy"))
+        File.Delete(Replay("th8_02.rpy"))
         f.Reget_MItem.PerformClick()
         Assert.Equal({"th8_01.rpy", "th8_03.rpy", "th8_04.rpy", "th8_09.rpy"}, Listed(f))
     End Sub
@@ -45,7 +45,7 @@ Public Class StartTests
         Dim f = Open()
         Dim other = Path.Combine(Dir, "other")
         Directory.CreateDirectory(other)
-        File.Copy(Path.Combine(Dir, "replay", "th8_02.rpy"), Path.Combine(other, "th8_02.rpy"))
+        File.Copy(Replay("th8_02.rpy"), Path.Combine(other, "th8_02.rpy"))
         f.RepFolder_FBDialog.SelectedPath = other
         Answers.Enqueue("OK")
         f.RepFolderPath_Button.PerformClick()
