@@ -366,7 +366,7 @@ Partial Public Class Form1
         ' Returns True only when the whole file was read. On an error the message is shown and
         ' False is returned. ReadType "config" restores folder and option settings, and "style"
         ' fills the three code boxes.
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Dim RC As Boolean = False
         Try
             'スタイルの読み出し　存在チェックAlreadyCheck済みなので
@@ -474,7 +474,9 @@ Partial Public Class Form1
             RC = False
         Finally
             'ファイル閉じる
-            sr.Close()
+            If Not sr Is Nothing Then
+                sr.Close()
+            End If
         End Try
         Return RC
     End Function

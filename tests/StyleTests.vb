@@ -28,4 +28,14 @@ Public Class StyleTests
         Assert.Equal("</table>", f.End_TBox.Text)
         Assert.Equal("table.html", f.OutFileName_TBox.Text)
     End Sub
+
+    <Fact>
+    Public Sub AStyleThatCannotBeOpened_IsReported()
+        Dim f = Open()
+        Using File.Open(Path.Combine(Dir, "style", "table_html.rts"), FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            f.Style_CBox.SelectedIndex = 0
+        End Using
+        Assert.Equal(3, Said.Count)
+        Assert.Equal("スタイルファイルの読み込みに失敗しました", Said(2))
+    End Sub
 End Class
