@@ -331,6 +331,7 @@ Partial Public Class Form1
             ' item. It is reset at 541.
             Progress_PBar.Maximum = FileList_LView.Items.Count
 
+            Try
             '処理対象ファイルの有・無
             If FileExist(OutFilePath) = True Then
 
@@ -364,7 +365,6 @@ Partial Public Class Form1
 
             '************************************************************************************************************************
 
-            Try
                 Dim EncodeValue As Integer
 
                 ' Windows code pages: 1200 UTF-16LE, 65001 UTF-8, 51932 EUC-JP, and 932 Shift_JIS
@@ -620,8 +620,8 @@ Partial Public Class Form1
                 End If
 
             Catch ex As Exception
-                ' Reached by failures outside the per-file catch, such as writing the header or
-                ' footer. The remaining output is abandoned.
+                ' Reached by failures outside the per-file catch, such as deleting the old file or
+                ' writing the header or footer. The remaining output is abandoned.
                 MsgBox("出力処理に失敗しました" & vbCrLf & "処理を中断します" & _
                        ex.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, _
                        "東方永夜抄 ReplayTable Maker")

@@ -78,6 +78,20 @@ Public Class ExportTests
     End Sub
 
     <Fact>
+    Public Sub Export_ReportsAnOldFileThatCannotBeDeleted()
+        Dim f = Open()
+        Dim target = Path.Combine(Dir, "out", "t.html")
+        File.WriteAllText(target, "old")
+        Pin(target)
+        Answers.Enqueue("Yes")
+        Export(f, "\fname")
+        Assert.Equal(2, Said.Count)
+        Assert.StartsWith("出力処理に失敗しました", Said(1))
+        Assert.Equal("old", File.ReadAllText(target))
+        Assert.True(f.Run_Button.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub Export_RefusesAnEmptyFileName()
         Dim f = Open()
         Export(f, "\fname", "")

@@ -14,6 +14,7 @@ Public MustInherit Class Harness
     Protected OnDialog As Action(Of String)
     Private WithEvents Clicker As New Timer With {.Interval = 20}
     Private ReadOnly Home As String = Environment.CurrentDirectory
+    Private ReadOnly Pinned As New List(Of String)
     Protected Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding(932)
 
     Protected Sub New()
@@ -32,6 +33,12 @@ Public MustInherit Class Harness
     Protected Function Replay(ByVal Name As String) As String
         Return Path.Combine(Dir, "replay", Name)
     End Function
+
+    ''' <summary>Makes a file that cannot be deleted (immutable) until the test ends, as a file that another program holds open on Windows.</summary>
+    Protected Sub Pin(ByVal FilePath As String)
+        Process.Start("chattr", "+i """ & FilePath & """").WaitForExit()
+        Pinned.Add(FilePath)
+    End Sub
 
     ''' <summary>A config.ini line as Form1_Closing writes it.</summary>
     Protected Shared Function Setting(ByVal Name As String, ByVal Value As String) As String
@@ -84,6 +91,9 @@ Public MustInherit Class Harness
             f.Dispose()
         Next
         Environment.CurrentDirectory = Home
+        For Each f In Pinned
+            Process.Start("chattr", "-i """ & f & """").WaitForExit()
+        Next
         For Each f In Directory.GetFiles(Dir, "*", SearchOption.AllDirectories)
             File.SetAttributes(f, FileAttributes.Normal)
         Next
