@@ -226,8 +226,15 @@ Partial Public Class Form1
                             B_count = B_count + 1
                             count = B_count
                         Else
-                            File.Delete(_Path)
-                            FileList_LView.Items.RemoveAt(FileList_LView.SelectedIndices(count))
+                            Try
+                                File.Delete(_Path)
+                                FileList_LView.Items.RemoveAt(FileList_LView.SelectedIndices(count))
+                            Catch ex As Exception
+                                ' A file that cannot be deleted is kept, like a read-only one.
+                                MsgBox(ex.Message, 16, "東方永夜抄 ReplayTable Maker")
+                                B_count = B_count + 1
+                                count = B_count
+                            End Try
                         End If
 
                     Else

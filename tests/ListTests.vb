@@ -31,15 +31,18 @@ Public Class ListTests
     End Sub
 
     <Fact>
-    Public Sub Delete_DeletesWritableFilesAndKeepsReadOnlyOnes()
+    Public Sub Delete_DeletesWritableFilesAndKeepsReadOnlyOrUndeletableOnes()
         Dim f = Open()
         File.SetAttributes(Replay("th8_01.rpy"), FileAttributes.ReadOnly)
-        f.FileList_LView.Items(0).Selected = True
-        f.FileList_LView.Items(1).Selected = True
+        Pin(Replay("th8_03.rpy"))
+        For i = 0 To 2
+            f.FileList_LView.Items(i).Selected = True
+        Next
         Answers.Enqueue("Yes")
         f.Delete_MItem.PerformClick()
         Assert.Equal("読み取り専用に設定されているため削除できません", Said(1))
-        Assert.Equal(2, Said.Count)
+        Assert.Contains(Replay("th8_03.rpy"), Said(2))
+        Assert.Equal(3, Said.Count)
         Assert.True(File.Exists(Replay("th8_01.rpy")))
         Assert.False(File.Exists(Replay("th8_02.rpy")))
         Assert.Equal({"th8_01.rpy", "th8_03.rpy", "th8_04.rpy"}, Listed(f))
