@@ -59,6 +59,7 @@ Partial Public Class Form1
             ' copy with the same name is running.
             MsgBox("多重起動はできません。", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "東方永夜抄 ReplayTable Maker")
             Application.Exit()
+            Exit Sub
         End If
 
 
@@ -104,6 +105,7 @@ Partial Public Class Form1
                 'ある場合の処理
                 RepFolderPath = "C:\Program Files\上海アリス幻楽団\東方永夜抄\replay"
                 RepFolderPath_Label.Text = RepFolderPath '設定されたパスを表示
+                GetAllFiles(RepFolderPath, "th8_*.rpy")
             Else
                 '存在しない場合の処理
                 MsgBox("リプレイフォルダを指定してください", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "東方永夜抄 ReplayTable Maker")
@@ -359,6 +361,7 @@ Partial Public Class Form1
                     MsgBox(OutFilePath & "は読み取り専用属性に設定されています", _
                            MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, _
                            "東方永夜抄 ReplayTable Maker")
+                    Exit Sub
 
                 End If
             End If
@@ -448,10 +451,11 @@ Partial Public Class Form1
                         'ファイルが存在しない場合進行しない
                         If FileExist(ReadFilePath) = True Then
 
+                            Dim sr As System.IO.StreamReader = Nothing
                             Try
                                 ' Replays are read as Shift_JIS so the Japanese labels match the
                                 ' Case strings.
-                                Dim sr As New System.IO.StreamReader(ReadFilePath, System.Text.Encoding.GetEncoding(932))
+                                sr = New System.IO.StreamReader(ReadFilePath, System.Text.Encoding.GetEncoding(932))
 
                                 ' ─────────────────────────────────────────────────────────────
                                 'スコアはタブ2つ
@@ -592,6 +596,9 @@ Partial Public Class Form1
 
                                 ' Only this file is abandoned. The loop continues and the footer
                                 ' is still written.
+                                If Not sr Is Nothing Then
+                                    sr.Close()
+                                End If
                                 MsgBox(ReadFilePath & vbCrLf & "の状態が疑わしいです" & _
                                 "このファイルを無視して作業を続行します" & vbCrLf & ex.Message, _
                                 MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")

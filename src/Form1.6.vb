@@ -506,8 +506,8 @@ Public Class FileWriter
             ' it first. PrintLine also ends Data with a line break. Data already ending in vbCrLf
             ' therefore gains an empty line, which ReadFile skips because it has no key.
             FileOpen(FFN, FileName, OpenMode.Append, OpenAccess.Default, OpenShare.Default)
-            PrintLine(FFN, Data)
             FC = True
+            PrintLine(FFN, Data)
         Catch ex As Exception
             ' Errors are shown here and not rethrown, so the caller carries on as if the write
             ' succeeded.
@@ -520,20 +520,23 @@ Public Class FileWriter
         End Try
     End Sub
     Public Sub OutText(ByVal FileNameData As String, ByVal Data As String, ByVal AppendMode As Boolean, ByVal CodeSet As Integer)
+        Dim sw As System.IO.StreamWriter = Nothing
         Try
             Dim FFN As Integer = FreeFile()
             Dim FN As String = FileNameData
             Dim FC As Boolean
             ' An AppendMode of False replaces the file. CodeSet is a code page number passed to
             ' Encoding.GetEncoding.
-            Dim sw As New System.IO.StreamWriter(FileNameData, AppendMode, System.Text.Encoding.GetEncoding(CodeSet))
+            sw = New System.IO.StreamWriter(FileNameData, AppendMode, System.Text.Encoding.GetEncoding(CodeSet))
             sw.Write(Data)
             sw.Close()
             FC = True
         Catch ex As Exception
             MsgBox("ログファイルが正常生成されませんでした" & vbCrLf & ex.Message, 16, "東方永夜抄 ReplayTable Maker")
         Finally
-
+            If Not sw Is Nothing Then
+                sw.Close()
+            End If
         End Try
     End Sub
 #End Region
