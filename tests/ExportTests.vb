@@ -62,7 +62,7 @@ Public Class ExportTests
     End Sub
 
     <Fact>
-    Public Sub Export_AsksBeforeOverwriting()
+    Public Sub Export_AsksBeforeOverwritingAndReportsAnOldFileThatCannotBeDeleted()
         Dim f = Open()
         Dim target = Path.Combine(Dir, "out", "t.html")
         File.WriteAllText(target, "old")
@@ -72,22 +72,16 @@ Public Class ExportTests
         Assert.True(f.Run_Button.Enabled)
         Answers.Enqueue("Yes")
         Export(f, "\fname")
-        Assert.Equal("<top>th8_01.rpyth8_02.rpyth8_03.rpyth8_04.rpy<end>", File.ReadAllText(target, SJIS))
+        Dim table = "<top>th8_01.rpyth8_02.rpyth8_03.rpyth8_04.rpy<end>"
+        Assert.Equal(table, File.ReadAllText(target, SJIS))
         Dim question = target & "は既に存在します" & vbCrLf & "上書きしますか？"
         Assert.Equal({question, question, "出力処理が完了しました"}, Said)
-    End Sub
-
-    <Fact>
-    Public Sub Export_ReportsAnOldFileThatCannotBeDeleted()
-        Dim f = Open()
-        Dim target = Path.Combine(Dir, "out", "t.html")
-        File.WriteAllText(target, "old")
         Pin(target)
         Answers.Enqueue("Yes")
         Export(f, "\fname")
-        Assert.Equal(2, Said.Count)
-        Assert.StartsWith("出力処理に失敗しました", Said(1))
-        Assert.Equal("old", File.ReadAllText(target))
+        Assert.Equal(5, Said.Count)
+        Assert.StartsWith("出力処理に失敗しました", Said(4))
+        Assert.Equal(table, File.ReadAllText(target, SJIS))
         Assert.True(f.Run_Button.Enabled)
     End Sub
 
