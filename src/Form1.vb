@@ -230,4 +230,13 @@ Partial Public Class Form1
 
 #End Region
 
+#Region " Windows Control code "
+
+#End Region
+
+#Region " Windows フォーム デザイナ で生成されたコード "
+
+
+#End Region
+
 End Class
