@@ -89,11 +89,11 @@ Partial Public Class Form1
                 Info_Label.Text = "設定の保存が完了しました"
             Else
                 'READ-ONLY属性ファイルありの場合は書き込みを中断
-                MsgBox("mystyle.rtsは読み取り専用属性に設定されています", 16, "東方永夜抄 ReplayTable Maker")
+                MsgBox("mystyle.rtsは読み取り専用属性に設定されています", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
                 Info_Label.Text = "設定の保存に失敗しました"
             End If
         Catch ex As Exception
-            MsgBox("設定の保存に失敗しました", 16, "東方永夜抄 ReplayTable Maker")
+            MsgBox("設定の保存に失敗しました", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
             Info_Label.Text = "設定の保存に失敗しました"
         Finally
             ' Runs on success, failure and error alike.
@@ -125,8 +125,8 @@ Partial Public Class Form1
 
 
     Private Sub Style_CBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Style_CBox.SelectedIndexChanged
-        ' 1 is the OK result. Any other answer abandons the load and keeps the current code.
-        If MsgBox("スタイルファイルを読み込もうとしています" & vbCrLf & "現在の出力コードは破棄されますが続行しますか？", MsgBoxStyle.OkCancel, "東方永夜抄 ReplayTable Maker") = 1 Then
+        ' Any answer but OK abandons the load and keeps the current code.
+        If MsgBox("スタイルファイルを読み込もうとしています" & vbCrLf & "現在の出力コードは破棄されますが続行しますか？", MsgBoxStyle.OkCancel, "東方永夜抄 ReplayTable Maker") = MsgBoxResult.Ok Then
             ' The boxes are emptied before the file checks, so a missing or unreadable style
             ' leaves them empty.
             Top_TBox.Clear()
@@ -134,13 +134,13 @@ Partial Public Class Form1
             End_TBox.Clear()
             If System.IO.File.Exists("style/" & Style_CBox.Text) Then
                 If ReadFile("style/" & Style_CBox.Text, "style") = False Then
-                    MsgBox("スタイルファイルの読み込みに失敗しました", 16, "東方永夜抄 ReplayTable Maker")
+                    MsgBox("スタイルファイルの読み込みに失敗しました", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
                 End If
             Else
-                MsgBox(Style_CBox.Text & "は存在しません", 16, "東方永夜抄 ReplayTable Maker")
+                MsgBox(Style_CBox.Text & "は存在しません", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
             End If
         Else
-            MsgBox("読み込みを中断しました", 64, "東方永夜抄 ReplayTable Maker")
+            MsgBox("読み込みを中断しました", MsgBoxStyle.Information, "東方永夜抄 ReplayTable Maker")
         End If
     End Sub
 #End Region
@@ -222,7 +222,7 @@ Partial Public Class Form1
                     If File.Exists(_Path) Then
                         '存在する場合のみ削除
                         If (FileAttributes.ReadOnly And File.GetAttributes(_Path)) = FileAttributes.ReadOnly Then
-                            MsgBox("読み取り専用に設定されているため削除できません", 16, "東方永夜抄 ReplayTable Maker")
+                            MsgBox("読み取り専用に設定されているため削除できません", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
                             B_count = B_count + 1
                             count = B_count
                         Else
@@ -231,16 +231,15 @@ Partial Public Class Form1
                                 FileList_LView.Items.RemoveAt(FileList_LView.SelectedIndices(count))
                             Catch ex As Exception
                                 ' A file that cannot be deleted is kept, like a read-only one.
-                                MsgBox(ex.Message, 16, "東方永夜抄 ReplayTable Maker")
+                                MsgBox(ex.Message, MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
                                 B_count = B_count + 1
                                 count = B_count
                             End Try
                         End If
 
                     Else
-                        ' 6 is the Yes result. Answering No keeps the entry in the list and the
-                        ' selection.
-                        If MsgBox(_Path & vbCrLf & "上記のファイルは存在しません" & vbCrLf & "リストより削除しますか？", MsgBoxStyle.YesNo, "東方永夜抄 ReplayTable Maker") = 6 Then
+                        ' Answering No keeps the entry in the list and the selection.
+                        If MsgBox(_Path & vbCrLf & "上記のファイルは存在しません" & vbCrLf & "リストより削除しますか？", MsgBoxStyle.YesNo, "東方永夜抄 ReplayTable Maker") = MsgBoxResult.Yes Then
                             'はいの場合
                             FileList_LView.Items.RemoveAt(FileList_LView.SelectedIndices(count))
                         Else
@@ -511,7 +510,7 @@ Public Class FileWriter
         Catch ex As Exception
             ' Errors are shown here and not rethrown, so the caller carries on as if the write
             ' succeeded.
-            MsgBox(FileName & "が正常生成されませんでした" & vbCrLf & ex.Message, 16, "東方永夜抄 ReplayTable Maker")
+            MsgBox(FileName & "が正常生成されませんでした" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
         Finally
             'ファイルをクローズする
             If FC = True Then
@@ -532,7 +531,7 @@ Public Class FileWriter
             sw.Close()
             FC = True
         Catch ex As Exception
-            MsgBox("ログファイルが正常生成されませんでした" & vbCrLf & ex.Message, 16, "東方永夜抄 ReplayTable Maker")
+            MsgBox("ログファイルが正常生成されませんでした" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
         Finally
             If Not sw Is Nothing Then
                 sw.Close()
