@@ -521,15 +521,11 @@ Public Class FileWriter
     Public Sub OutText(ByVal FileNameData As String, ByVal Data As String, ByVal AppendMode As Boolean, ByVal CodeSet As Integer)
         Dim sw As System.IO.StreamWriter = Nothing
         Try
-            Dim FFN As Integer = FreeFile()
-            Dim FN As String = FileNameData
-            Dim FC As Boolean
             ' An AppendMode of False replaces the file. CodeSet is a code page number passed to
             ' Encoding.GetEncoding.
             sw = New System.IO.StreamWriter(FileNameData, AppendMode, System.Text.Encoding.GetEncoding(CodeSet))
             sw.Write(Data)
             sw.Close()
-            FC = True
         Catch ex As Exception
             MsgBox("ログファイルが正常生成されませんでした" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
         Finally
@@ -645,31 +641,26 @@ Public Class ListViewItemComparer
                 result = String.Compare(
                     listX.SubItems(_column).Text,
                     listY.SubItems(_column).Text)
-                Exit Select
 
             Case ComparerMode.Integer
                 result = Integer.Parse(
                     listX.SubItems(_column).Text) - _
                     Integer.Parse(listY.SubItems(_column).Text)
-                Exit Select
 
             Case ComparerMode.Long
                 result = Long.Parse(
                     listX.SubItems(_column).Text) - _
                     Long.Parse(listY.SubItems(_column).Text)
-                Exit Select
 
             Case ComparerMode.Double
                 result = Double.Parse(
                     listX.SubItems(_column).Text) - _
                     Double.Parse(listY.SubItems(_column).Text)
-                Exit Select
 
             Case ComparerMode.DateTime
                 result = DateTime.Compare(
                     DateTime.Parse(listX.SubItems(_column).Text),
                     DateTime.Parse(listY.SubItems(_column).Text))
-                Exit Select
         End Select
 
         ' Clamp to -1, 0 or 1 before returning. A Double difference can be a fraction: 0.25 - 0.5
