@@ -237,7 +237,7 @@ Partial Public Class Form1
             WriteDynamicText += "[AutoExtension  ]`" & PrepAutoExtension
 
 
-            obj.Ini_Writer(WriteDynamicText, "config.ini") '.ini書き込み
+            Writer.Ini_Writer(WriteDynamicText, "config.ini") '.ini書き込み
 
             '保存終了
 
@@ -388,12 +388,12 @@ Partial Public Class Form1
                 If OutCode_Top_CBox.Checked = True Then
                     ' Only the header call passes False as the third argument. The per-replay and
                     ' footer calls pass True.
-                    obj.OutText(OutFilePath, Top_TBox.Text.Replace("\today", Today).Replace _
+                    Writer.OutText(OutFilePath, Top_TBox.Text.Replace("\today", Today).Replace _
                             ("\now", Now).Replace("\time", TimeOfDay), False, EncodeValue)
                 End If
 
                 '全体ファイル数を取得し、カウンターファイルにセットする
-                Dim TargetFile As Integer = FileList_LView.Items.Count
+                Dim TargetFileCount As Integer = FileList_LView.Items.Count
 
 
                 ' With per-replay output off, no replay is read and no completion message is
@@ -411,7 +411,7 @@ Partial Public Class Form1
                         ReadFilePath = FileList_LView.Items(i).SubItems(13).Text
 
                         Info_Label.Text = "出力中です　" & _
-                                     " 全体( " & ProgressCounter & " / " & TargetFile & " )" & _
+                                     " 全体( " & ProgressCounter & " / " & TargetFileCount & " )" & _
                                       Path.GetFileName(ReadFilePath)
                         '----------------------------------
                         'キャッシュの初期化
@@ -462,8 +462,8 @@ Partial Public Class Form1
                                 ' ─────────────────────────────────────────────────────────────
 
                                 Do While (sr.Peek() > -1)
-                                    Dim strReader As String = sr.ReadLine()
-                                    Dim strArray() As String = strReader.Split(vbTab)    'オリジナルファイルを読む
+                                    Dim strLine As String = sr.ReadLine()
+                                    Dim strArray() As String = strLine.Split(vbTab)    'オリジナルファイルを読む
                                     ' Searches fields from the right for one ending in プレイヤー名 and
                                     ' takes the next field. If that field is last, x + 1 is out of
                                     ' range and throws.
@@ -578,7 +578,7 @@ Partial Public Class Form1
                                 sr.Close()
                                 ' \lcnt is the row position (i + 1), so it still counts rows
                                 ' skipped by the mode filter or by errors.
-                                obj.OutText(OutFilePath, Loop_TBox.Text.Replace("\lcnt", (i + 1)).Replace("\today", Today).Replace _
+                                Writer.OutText(OutFilePath, Loop_TBox.Text.Replace("\lcnt", (i + 1)).Replace("\today", Today).Replace _
                                         ("\now", Now).Replace("\time", TimeOfDay) _
                                         .Replace("\pname", PlayerName).Replace("\pmode", Mode).Replace("\pdate", PlayDate) _
                                         .Replace("\pday", PlayDay).Replace("\ptime", PlayTime) _
@@ -621,7 +621,7 @@ Partial Public Class Form1
 
 
                 If OutCode_End_CBox.Checked = True Then
-                    obj.OutText(OutFilePath, End_TBox.Text.Replace("\today", Today).Replace _
+                    Writer.OutText(OutFilePath, End_TBox.Text.Replace("\today", Today).Replace _
                             ("\now", Now).Replace("\time", TimeOfDay), True, EncodeValue)
 
                 End If
@@ -674,21 +674,21 @@ Partial Public Class Form1
             ' Also enables the list menu items, even for files that end up rejected.
             MyReplayItem = GetReplayFileDetail(fileArray(i))
             Dim count As Integer
-            Dim PrepukeruArray() As String = MyReplayItem.Split(vbTab)
+            Dim ReplayItemArray() As String = MyReplayItem.Split(vbTab)
 
 
-            count = PrepukeruArray.Length()
+            count = ReplayItemArray.Length()
 
             ' An empty string from GetReplayFileDetail splits into one field, so rejected files
             ' are skipped here. The 14 fields must line up with the 14 ColumnModes and with
             ' SubItems(0) to SubItems(13) used elsewhere.
             If count = 14 Then
                 '下の列へ全ファイルを表示
-                FileList_LView.Items.Add(New ListViewItem(New String() {PrepukeruArray(0), PrepukeruArray(1), _
-                                        PrepukeruArray(2), PrepukeruArray(3), PrepukeruArray(4), _
-                                        PrepukeruArray(5), PrepukeruArray(6), PrepukeruArray(7), _
-                                        PrepukeruArray(8), PrepukeruArray(9), PrepukeruArray(10), _
-                                        PrepukeruArray(11), PrepukeruArray(12), PrepukeruArray(13)}))
+                FileList_LView.Items.Add(New ListViewItem(New String() {ReplayItemArray(0), ReplayItemArray(1), _
+                                        ReplayItemArray(2), ReplayItemArray(3), ReplayItemArray(4), _
+                                        ReplayItemArray(5), ReplayItemArray(6), ReplayItemArray(7), _
+                                        ReplayItemArray(8), ReplayItemArray(9), ReplayItemArray(10), _
+                                        ReplayItemArray(11), ReplayItemArray(12), ReplayItemArray(13)}))
             End If
 
         Next
@@ -705,7 +705,7 @@ Partial Public Class Form1
         Remove_MItem.Enabled = True
         Delete_MItem.Enabled = True
 
-        Dim Keep_i As Integer = 0
+        Dim LabelCount As Integer = 0
 
         Dim ReadFilePath As String
         Dim MyReplayItem As String
@@ -741,7 +741,7 @@ Partial Public Class Form1
         BombCount = 0
 
 
-        ' These placeholders only remain if the line is absent, and then Keep_i is short as well.
+        ' These placeholders only remain if the line is absent, and then LabelCount is short as well.
         FPS = "-------"
         Human = "-------"
 
@@ -757,17 +757,17 @@ Partial Public Class Form1
                 Do While (sr.Peek() > -1)
 
                     ' A line that throws is ignored individually. Its label is then not counted in
-                    ' Keep_i, so the file fails the version check rather than showing partial
+                    ' LabelCount, so the file fails the version check rather than showing partial
                     ' data.
                     Try
-                        Dim strReader As String = sr.ReadLine()
+                        Dim strLine As String = sr.ReadLine()
 
-                        Dim strArray() As String = strReader.Split(vbTab)    'オリジナルファイルを読む
+                        Dim strArray() As String = strLine.Split(vbTab)    'オリジナルファイルを読む
 
                         For x As Integer = strArray.Length - 1 To 0 Step -1
                             If strArray(x).EndsWith("プレイヤー名") Then
                                 PlayerName = strArray(x + 1).Trim() 'プレイヤー名
-                                Keep_i += 1
+                                LabelCount += 1
                                 Exit For
                             End If
                         Next
@@ -775,22 +775,22 @@ Partial Public Class Form1
                         Select Case strArray(0)
                             Case "プレイ時刻"
                                 PlayCode = strArray(1).Trim() 'フル出力
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "キャラ名"
                                 CharName = strArray(1).Trim() 'キャラネーム
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "スコア"
                                 Score = CLng(strArray(2).Trim())
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "難易度"
                                 ScoreLevel = strArray(2).Trim() 'スコアレベル
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "カード名"
@@ -804,38 +804,38 @@ Partial Public Class Form1
                                     End If
                                 Next
                                 Spell = "SpellCardPractice"
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
                             Case "最終ステージ"
                                 CardName = strArray(1).Trim() 'スペルカード
                                 Spell = "Story / Practice"
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "ミス回数"
                                 MissCount = CInt(strArray(1).Trim()) 'ミス回数
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "ボム回数"
                                 BombCount = CInt(strArray(1).Trim()) 'ボム回数
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "処理落ち率"
                                 FPS = strArray(1).Trim() 'FPS
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                             Case "人間率"
                                 Human = strArray(2).Trim() '人間率
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
 
                             Case "ゲームのバージョン"
                                 Version = strArray(1).Trim()
-                                Keep_i += 1
+                                LabelCount += 1
                                 Continue Do
 
                         End Select
@@ -853,13 +853,13 @@ Partial Public Class Form1
 
         End If
 
-        ' And binds tighter than Or, so each version is paired with its own count. Keep_i counts
+        ' And binds tighter than Or, so each version is paired with its own count. LabelCount counts
         ' recognised label lines: version 1.00 needs 11 and 0.02/0.03 need 10. A missing,
         ' unparseable or repeated label changes the count and the replay is dropped as an empty
         ' string.
-        If Version.StartsWith("1.00") And Keep_i = 11 Or _
-         Version.StartsWith("0.03") And Keep_i = 10 Or _
-         Version.StartsWith("0.02") And Keep_i = 10 Then
+        If Version.StartsWith("1.00") And LabelCount = 11 Or _
+         Version.StartsWith("0.03") And LabelCount = 10 Or _
+         Version.StartsWith("0.02") And LabelCount = 10 Then
             MyReplayItem = Path.GetFileName(ReadFilePath)
             MyReplayItem += vbTab & PlayerName
             MyReplayItem += vbTab & PlayCode 'プレイ時刻のまま

@@ -85,7 +85,7 @@ Partial Public Class Form1
                 Next er
                 ' Paths under "style" are relative, so they resolve against the current working
                 ' directory.
-                obj.Ini_Writer(All_Data, "style/mystyle.rts")
+                Writer.Ini_Writer(All_Data, "style/mystyle.rts")
                 Info_Label.Text = "設定の保存が完了しました"
             Else
                 'READ-ONLY属性ファイルありの場合は書き込みを中断

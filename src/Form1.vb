@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' Created once for each form as part of construction; if the FileWriter constructor throws,
     ''' the form itself cannot be created.
     ''' </summary>
-    Private obj As New FileWriter                       '//Mainフォーム貸出し用オブジェクト(DB込み)
+    Private Writer As New FileWriter                       '//Mainフォーム貸出し用オブジェクト(DB込み)
     ''' <summary>
     ''' These three paths start as Nothing, not as empty strings, until a value is assigned.
     ''' </summary>
