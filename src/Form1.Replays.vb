@@ -4,9 +4,6 @@ Imports System.Text
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Windows Forms needs a single-threaded apartment on the UI thread.
-    ''' </summary>
     <System.STAThread()> Public Shared Sub Main()
         System.Windows.Forms.Application.EnableVisualStyles()
         System.Windows.Forms.Application.Run(New Form1())
@@ -330,7 +327,7 @@ Partial Public Class Form1
 
             Progress_PBar.Minimum = 0
             ' The counter is incremented before each file, so the bar reaches Maximum on the last
-            ' item. It is reset at 541.
+            ' item. It is reset once the loop ends.
             Progress_PBar.Maximum = FileList_LView.Items.Count
 
             Try

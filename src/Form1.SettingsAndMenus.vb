@@ -96,7 +96,6 @@ Partial Public Class Form1
             MsgBox("設定の保存に失敗しました", MsgBoxStyle.Critical, "東方永夜抄 ReplayTable Maker")
             Info_Label.Text = "設定の保存に失敗しました"
         Finally
-            ' Runs on success, failure and error alike.
             Save_Button.Enabled = True
             [Using](True)
         End Try
@@ -333,7 +332,6 @@ Partial Public Class Form1
     '%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%%
     Private Function FileExist(ByVal FilePath As String) As Boolean
         Dim dt As Boolean = False
-        ' File.Exists returns False rather than throwing for a directory or an invalid path.
         If File.Exists(FilePath) Then
             dt = True
         Else

@@ -4,32 +4,14 @@ Partial Public Class Form1
 #Region " Windows フォーム デザイナで生成されたコード "
 
 #Region " 開発元フォーム"
-    ''' <summary>
-    ''' Declared without New, so this stays Nothing until something is assigned; code that reads it
-    ''' first has to allow for Nothing.
-    ''' </summary>
     Private listViewItemSorter As ListViewItemComparer
-    ''' <summary>
-    ''' Created once for each form as part of construction; if the FileWriter constructor throws,
-    ''' the form itself cannot be created.
-    ''' </summary>
     Private Writer As New FileWriter                       '//Mainフォーム貸出し用オブジェクト(DB込み)
-    ''' <summary>
-    ''' These three paths start as Nothing, not as empty strings, until a value is assigned.
-    ''' </summary>
     Private FileName As String
     Private RepFolderPath As String
     Private OutFolderPath As String
-    ''' <summary>
-    ''' A class-level Dim is Private, like the fields above, and it starts True for every new form.
-    ''' </summary>
     Dim FormCloseEnabled As Boolean = True
 #End Region
 
-    ''' <summary>
-    ''' Field initializers such as the FileWriter and FormCloseEnabled run right after MyBase.New
-    ''' returns and before InitializeComponent, so both are set before any control is built.
-    ''' </summary>
     Public Sub New()
         MyBase.New()
 
@@ -37,10 +19,6 @@ Partial Public Class Form1
         InitializeComponent()
     End Sub
 
-    ''' <summary>
-    ''' WithEvents lets Handles clauses bind to these controls; assigning a different control to one
-    ''' of these fields moves its handlers from the old control to the new one.
-    ''' </summary>
     Friend WithEvents Label69 As System.Windows.Forms.Label
     Friend WithEvents Label68 As System.Windows.Forms.Label
     Friend WithEvents Label67 As System.Windows.Forms.Label
@@ -89,15 +67,11 @@ Partial Public Class Form1
 
     'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' Managed components are released only on an explicit Dispose; on the finalizer path
-        ' disposing is False and they are left alone, since they may already have been finalized.
         If disposing Then
-            ' components can be Nothing, and this check keeps Dispose from throwing in that case.
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
         End If
-        ' The base class runs its own cleanup on both paths, whatever the value of disposing.
         MyBase.Dispose(disposing)
     End Sub
 
@@ -128,10 +102,6 @@ Partial Public Class Form1
     Friend WithEvents Human_Label As System.Windows.Forms.Label
     Friend WithEvents OutCode_GBox As System.Windows.Forms.GroupBox
     Friend WithEvents Version_Label As System.Windows.Forms.Label
-    ''' <summary>
-    ''' SelectedPath carries the user's choice only after ShowDialog returns DialogResult.OK; on
-    ''' Cancel it must not be taken as a new folder.
-    ''' </summary>
     Friend WithEvents RepFolder_FBDialog As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents RepFolderPath_Label As System.Windows.Forms.Label
     Friend WithEvents RepFolderPath_Button As System.Windows.Forms.Button
@@ -184,10 +154,6 @@ Partial Public Class Form1
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents OutRepMode_GBox As System.Windows.Forms.GroupBox
     Friend WithEvents AllClear_MItem As System.Windows.Forms.MenuItem
-    ''' <summary>
-    ''' The order of these ColumnHeader fields has no effect on the column order; the order in which
-    ''' they are added to the ListView sets it.
-    ''' </summary>
     Friend WithEvents FileList_LView As System.Windows.Forms.ListView
     Friend WithEvents FileName_CHeader As System.Windows.Forms.ColumnHeader
     Friend WithEvents Card_CHeader As System.Windows.Forms.ColumnHeader
