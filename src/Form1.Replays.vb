@@ -317,8 +317,7 @@ Partial Public Class Form1
 
         '出力先のパスを設定する
         OutFilePath = OutFolderPath_Label.Text & "/" & OutFileName_TBox.Text.Trim
-        ' Every exit after this point must call [Using](True). The No branch does so directly and
-        ' the Finally covers the rest.
+        ' Every exit after this point is inside the Try below, whose Finally calls [Using](True).
         [Using](False)    '連打防止
         ' ─────────────────────────────────────────────────────────────
         '後片付け/既にファイルがあるか確認
@@ -348,7 +347,6 @@ Partial Public Class Form1
 
                         Case MsgBoxResult.No
 
-                            [Using](True)
                             Exit Sub
 
                     End Select
